@@ -49,7 +49,8 @@ Public Class FrmMainTests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
     End Sub
 
-    ' Runs the action, closes the message box that it shows and returns its text.
+    ' Runs the action, closes the message box that it shows and returns its text (which Mono's
+    ' message box keeps in msgbox_text).
     Private Shared Function MessageShownBy(ByVal action As Action) As String
         Dim text As String = Nothing
         Dim closer As New Timer With {.Interval = 100}
