@@ -102,8 +102,12 @@ Public Class frmMain
         HighLightInspection()
 
         ' The interval is read again on every tick, so a new value in TextBox1, in milliseconds,
-        ' applies from the next cycle.
-        Timer2.Interval = Int(TextBox1.Text)
+        ' applies from the next cycle. While it holds no valid interval, for example while it is
+        ' being edited, the current interval stays.
+        Try
+            Timer2.Interval = Int(TextBox1.Text)
+        Catch ex As Exception
+        End Try
     End Sub
 
     'Update Left display on timer out
@@ -344,7 +348,7 @@ Public Class frmMain
             CogToolGroupEditV21.Subject = CType(myJob.VisionTool, CogToolGroup)
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub

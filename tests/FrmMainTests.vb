@@ -140,6 +140,10 @@ Public Class FrmMainTests
                      form.TextBox1.Text = "300"
                      WaitFor(Function() ShownJob(form) = 1 AndAlso form.Panel2.BackColor = Color.LightGreen)
                      Assert.Equal(300, form.Timer2.Interval)
+                     ' An emptied box, as while a new value is typed, keeps the interval.
+                     form.TextBox1.Text = ""
+                     WaitFor(Function() ShownJob(form) = 2)
+                     Assert.Equal(300, form.Timer2.Interval)
                      form.RunContCheckBox.Checked = False
                      Assert.False(form.Timer2.Enabled)
                      Assert.True(form.RunOnceButton.Enabled)
