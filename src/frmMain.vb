@@ -165,7 +165,7 @@ Public Class frmMain
     End Sub
 
     'Exit the program
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ' Timer1 is stopped before the display is disposed, so no later tick writes to it.
         Timer1.Stop()
         CogRecordDisplay1.Dispose()
