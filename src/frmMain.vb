@@ -297,9 +297,7 @@ Public Class frmMain
         ResizePicture(PictureBox7, ScaleInX, ScaleInY)
         ResizePicture(PictureBox8, ScaleInX, ScaleInY)
 
-        Dim AppSize As Size = Nothing
-        AppSize = New Size(Me.Size.Width * ScaleInX, Me.Size.Height * ScaleInY)
-        Me.Size = AppSize
+        Me.Size = New Size(Me.Size.Width * ScaleInX, Me.Size.Height * ScaleInY)
 
         ' The job manager is loaded only after the layout has been scaled.
         InitializeJobManager()
