@@ -305,26 +305,22 @@ Public Class frmMain
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click, PictureBox2.Click, PictureBox3.Click, PictureBox4.Click, PictureBox5.Click, PictureBox6.Click, PictureBox7.Click, PictureBox8.Click, Panel1.Click, Panel2.Click, Panel3.Click, Panel4.Click, Panel5.Click, Panel6.Click, Panel7.Click, Panel8.Click
 
-        Dim myType As String
-        Dim tempPicBox As New PictureBox
-        Dim tempPanel As New Panel
+        Dim myPanelNumber As String
 
         Try
             ' The sender is either a PictureBox or a Panel. DirectCast throws for a Panel, so the
             ' Catch reads the name from the Panel instead.
-            tempPicBox = DirectCast(sender, PictureBox)
-            myType = Strings.Right(tempPicBox.Name, 1)
+            myPanelNumber = Strings.Right(DirectCast(sender, PictureBox).Name, 1)
 
         Catch ex As Exception
-            tempPanel = DirectCast(sender, Panel)
-            myType = Strings.Right(tempPanel.Name, 1)
+            myPanelNumber = Strings.Right(DirectCast(sender, Panel).Name, 1)
         End Try
 
         Try
             ' The last character of the clicked control's name, for example "PictureBox3" or
             ' "Panel3", gives 3 and so job index 2. This works only while these controls keep
             ' names ending in a single digit from 1 to 8.
-            myActiveInspection = Int(myType) - 1
+            myActiveInspection = Int(myPanelNumber) - 1
 
             HighLightInspection()
 
